@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Drives Form1 as the program does: Load, then Timer1's tick and the tray and menu handlers.
 ''' Each test gets its own folder of serial ports (see stubs/My/MyComputer.Ports.vb).
@@ -45,9 +43,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AboutWindowShowsVersionAndSystem()
+    Public Sub AboutWindowShowsVersionAndSystemOnceHiddenToo()
         Dim info As New Devices.ComputerInfo
-        Using form = Loaded()
+        Using form As New Form1
+            form.Show()
+            Raise(form, "ButtonHide_Click")
+            Application.DoEvents()
+            Raise(form, "Timer1_Tick")
+            Application.DoEvents()
             Assert.Equal("Version 0.0.0.0", form.LabelVer.Text)
             Assert.Equal("OS Full Name:   " & info.OSFullName, form.LabelOSFullName.Text)
             Assert.Equal("OS Platform:      " & info.OSPlatform, form.LabelOSPlatform.Text)
