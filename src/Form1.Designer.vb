@@ -28,7 +28,7 @@ Partial Class Form1
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.DeviceManagerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Help2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItemExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.ButtonClose = New System.Windows.Forms.Button()
         Me.LabelVer = New System.Windows.Forms.Label()
@@ -64,7 +64,7 @@ Partial Class Form1
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DeviceManagerToolStripMenuItem, Me.AboutToolStripMenuItem, Me.Help2ToolStripMenuItem, Me.ToolStripMenuItemExit})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DeviceManagerToolStripMenuItem, Me.AboutToolStripMenuItem, Me.HelpToolStripMenuItem, Me.ToolStripMenuItemExit})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(160, 92)
         '
@@ -80,11 +80,11 @@ Partial Class Form1
         Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
         Me.AboutToolStripMenuItem.Text = "&About"
         '
-        'Help2ToolStripMenuItem
+        'HelpToolStripMenuItem
         '
-        Me.Help2ToolStripMenuItem.Name = "Help2ToolStripMenuItem"
-        Me.Help2ToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
-        Me.Help2ToolStripMenuItem.Text = "&Help"
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
+        Me.HelpToolStripMenuItem.Text = "&Help"
         '
         'ToolStripMenuItemExit
         '
@@ -292,7 +292,7 @@ Partial Class Form1
     Friend WithEvents DeviceManagerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LabelComputer As System.Windows.Forms.Label
     Friend WithEvents LabelFlash As System.Windows.Forms.Label
-    Friend WithEvents Help2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeaderCom As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeaderDescription As System.Windows.Forms.ColumnHeader

@@ -156,7 +156,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Help2ToolStripMenuItem.Click
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HelpToolStripMenuItem.Click
         Dim myData As String
 
         myData = My.Application.Info.DirectoryPath()
