@@ -14,7 +14,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Initialise available array that records previous serial port availability
-        For i As Integer = 0 To 39
+        For i As Integer = 0 To PORTS - 1
             available(i) = False
         Next
         'Set Version and get initial info on serial ports
