@@ -40,20 +40,19 @@ Public Class Form1
         get_port_info(msg, list, available, PORTS)
         ' A balloon follows either a port change or a left click on the tray icon.
         If msg <> "" Or showballoon = True Then
-            Dim title As String = ""
-            Dim message As String = list & title
-            Dim ml As String = msg
+            Dim title As String = list
+            Dim body As String = msg
 
-            If message.Length >= 59 Then
-                message = "Available COM:"
+            If title.Length >= 59 Then
+                title = "Available COM:"
                 ' Mid from 16 drops "Available COM: " (15 chars), so the body starts at the first
                 ' port number.
-                ml = Mid(list & title, 16) & vbCrLf & vbCrLf & msg
+                body = Mid(list, 16) & vbCrLf & vbCrLf & msg
             End If
 
             ' ShowBalloonTip rejects empty text; the trailing space keeps a click with no changes
             ' from throwing.
-            NotifyIcon1.ShowBalloonTip(250, message, ml & " ", ToolTipIcon.Info)
+            NotifyIcon1.ShowBalloonTip(250, title, body & " ", ToolTipIcon.Info)
             showballoon = False
         End If
         ' Reverts ButtonHide's ShowInTaskbar = True within a second, leaving only the tray icon.
