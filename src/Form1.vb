@@ -156,14 +156,14 @@ Public Class Form1
     End Sub
 
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HelpToolStripMenuItem.Click
-        Dim myData As String
+        Dim helpFile As String
 
-        myData = My.Application.Info.DirectoryPath()
-        myData = myData & "\" + "comavail.pdf"
+        helpFile = My.Application.Info.DirectoryPath()
+        helpFile = helpFile & "\" + "comavail.pdf"
         Try
-            Process.Start(myData)
+            Process.Start(helpFile)
         Catch Win32Ex As System.ComponentModel.Win32Exception
-            MsgBox("Cannot open: " & myData)
+            MsgBox("Cannot open: " & helpFile)
 
         End Try
     End Sub
