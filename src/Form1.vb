@@ -81,7 +81,6 @@ Public Class Form1
 
             was = available(i)
             isnow = False
-            port = ""
             For Each port In My.Computer.Ports.SerialPortNames()
                 ' "COM12" gives Val 12, matching i = 11; a name without a number gives 0 and
                 ' matches nothing.
@@ -149,7 +148,6 @@ Public Class Form1
             Try
                 Shell("C:\WINDOWS\system32\control.exe /name Microsoft.DeviceManager", AppWinStyle.NormalNoFocus)
             Catch ex As Exception
-                failed = True
                 MsgBox("Oops! - Dunno how to run device manager on this machine" & vbCrLf & vbCrLf & ex.Message)
             End Try
         End If
